@@ -5,6 +5,7 @@ Imports System.Web.UI.HtmlControls
 Namespace ASP
     Public Class labresult_resultentrydc_aspx
         Inherits Global.LabResult_ResultEntryDC
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
         Private Shared __stringResource As Object

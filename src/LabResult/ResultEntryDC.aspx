@@ -21,6 +21,10 @@
        
     </style>
 
+    <script src="../node_modules/jquery/dist/jquery.min.js" type="text/javascript"></script>
+
+    <script src="ResultEntryDC.js" type="text/javascript"></script>
+
 </head>
 <body>
     <form id="form1" runat="server">
@@ -114,6 +118,18 @@
                 <input type="hidden" id="hidSrslno" runat="server" />
                  <input type="hidden" id="hidbmcslno" runat="server" />
                 <table>
+                    <tr>
+                        <th>Neutro</th>
+                        <th>Lymph</th>
+                        <th>Eosin</th>
+                        <th>Mono</th>
+                        <th>Baso</th>
+                        <th>Blast</th>
+                        <th>P.Myelo</th>
+                        <th>Myelo</th>
+                        <th>M.Myelo</th>
+                        <th>Stab</th>
+                    </tr>
                     <tr>
                         <td style="width: 10%;">
                             <input type="text" id="txtNeutro" runat="server" maxlength="8" style="width: 90%;" />
