@@ -15,9 +15,10 @@ Public Class GenFunction
     End Sub
 
     ''' <summary>Runs the script in the browser once the response is shown, after a full or an async postback
-    ''' alike, in a script block of its own. The flag is the callers' own: both values run the script.</summary>
+    ''' alike, in a script block of its own (CDATA, which an async postback reads as XML). The flag is the
+    ''' callers' own: both values run the script.</summary>
     Public Sub RunScript(ByVal page As Page, ByVal script As String, ByVal callerFlag As Boolean)
-        ScriptManager.RegisterStartupScript(page, page.GetType(), Guid.NewGuid().ToString(), "<script type=""text/javascript"">" & script & "</script>", False)
+        ScriptManager.RegisterStartupScript(page, page.GetType(), Guid.NewGuid().ToString(), "<script type=""text/javascript"">//<![CDATA[" & vbLf & script & vbLf & "//]]></script>", False)
     End Sub
 
     ''' <summary>Appends the time, the message, the exception and the two strings to the log file.</summary>
