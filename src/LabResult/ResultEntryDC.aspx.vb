@@ -46,8 +46,7 @@ Partial Class LabResult_ResultEntryDC
         End If
         Dim dtr As DataTable
         dtr = New Cylaza.Mediware.CAS.Domain.MenuBLL().GetUserMenuData(Session("HoCode"), Session("UserCode"), Session("UserName"), "LR", "S", "")
-        If Not IsNothing(dtr) Then
-            If dtr.Rows.Count > 0 Then
+        If Not IsNothing(dtr) AndAlso dtr.Rows.Count > 0 Then
                 Dim MenuCnt As Integer
                 MenuCnt = dtr.Select("[CMENU_UNIQUEID]='PROVI_RESULTMARK_INENTRY'").Count
                 If MenuCnt > 0 Then
@@ -64,7 +63,6 @@ Partial Class LabResult_ResultEntryDC
                 Else
                     Me.txtlabtech.Disabled = True
                 End If
-            End If
         Else
             Me.txtlabtech.Disabled = True
             Me.chkprovisionalresult.Style.Add("display", "none")
