@@ -125,7 +125,7 @@ Public Class ResultEntryDCTests
     End Sub
 
     <Fact>
-    Public Sub SaveRefusesWithoutTechnicianAndOnAVerifiedResult()
+    Public Sub SaveRefusesWithoutTechnicianAndOnAVerifiedResultAndSaysWhenItFails()
         Dim browser As New Browser("U3")
         browser.Open("T5")
         Assert.Contains("ShowError('Error','Please select technician')", browser.PostBack("btnTempSave"))
@@ -134,6 +134,9 @@ Public Class ResultEntryDCTests
         browser.Open("T6")
         Assert.Contains("ShowError('Warning','Cannot save the result, Differential Count is already verified ');", browser.PostBack("btnTempSave", New Dictionary(Of String, String) From {{"txtNeutro", "1"}}))
         Assert.Equal("50", Value(browser.Open("T6"), "txtNeutro"))
+        browser.Open("T1")
+        Assert.Contains("ShowError('Error','There is an error')", browser.PostBack("btnTempSave", New Dictionary(Of String, String) From {{"hidSrslno", "999"}}))
+        Assert.Equal("", Value(browser.Open("T1"), "hdnMode"))
     End Sub
 
     <Fact>
