@@ -7,14 +7,14 @@ INSERT INTO BILL VALUES ('B1', 'BL/24/0001', 'P1001', 'Dr. Suresh Menon', 'I', '
 INSERT INTO TEST VALUES ('CBC', 'Complete Blood Count', 240, 'HAEM'), ('DC', 'Differential Count', 120, 'HAEM'), ('HB', 'Haemoglobin', 60, 'HAEM');
 -- B1: a DC test to enter, collected 20 minutes ago, and a haemoglobin already entered.
 -- B2 (a VIP's): collected 70 minutes ago (yellow), its DC result hidden, and a blocked haemoglobin.
--- B3: verified, past its turnaround time (red). B4: provisional, line 2 of the bill.
+-- B3: verified, blocked from printing, past its turnaround time (red). B4: provisional, line 2 of the bill.
 INSERT INTO TESTRESULT (BMC_SLNO, BMC_CNT, PD_CODE, TSC_PDCODESUB, PDC_TESTREPTYPE, LB_CODE, SMC_SLNO, SMC_COLLECTEDON, TSC_WORKLISTNO,
         TSC_RESULTHIDE, TSC_CHECKED, TSC_PRINTED, TSC_ENTRYDONE) VALUES
     ('B1', '1', 'CBC', 'DC', 'D', 'L1', 'S1001', datetime('now', '-20 minutes'), 'W11', 'N', 'N', 'N', 'N'),
     ('B1', '2', 'HB', 'HB', 'N', 'L1', 'S1001', datetime('now', '-20 minutes'), 'W11', 'N', 'N', 'N', 'Y'),
     ('B2', '1', 'CBC', 'DC', 'D', 'L1', 'S1002', datetime('now', '-70 minutes'), 'W12', 'Y', 'N', 'N', 'Y'),
     ('B2', '2', 'HB', 'HB', 'N', 'L1', 'S1002', datetime('now', '-70 minutes'), 'W12', 'N', 'N', 'B', 'Y'),
-    ('B3', '1', 'CBC', 'DC', 'D', 'L1', 'S1003', datetime('now', '-300 minutes'), 'W13', 'N', 'Y', 'Y', 'Y'),
+    ('B3', '1', 'CBC', 'DC', 'D', 'L1', 'S1003', datetime('now', '-300 minutes'), 'W13', 'N', 'Y', 'B', 'Y'),
     ('B4', '2', 'CBC', 'DC', 'D', 'L1', 'S1004', datetime('now', '-5 minutes'), 'W14', 'N', 'P', 'N', 'Y');
 INSERT INTO DCRESULT (BMC_SLNO, BMC_CNT, PD_CODE, DCC_NEUTRO, DCC_LYMPH, DCC_EOSIN, DCC_MONO, DCC_BASO, DCC_BLAST, DCC_PMYELO,
         DCC_MYELO, DCC_MMYELO, DCC_STAB, DCC_OTHERS, RPC_DONE, USER_CODE, HO_CODE, OU_CODE) VALUES
