@@ -50,6 +50,11 @@ Public Class ResultEntryDCTests
             Return Regex.Unescape(Client.SendAsync(request).Result.Content.ReadAsStringAsync().Result)
         End Function
 
+        ''' <summary>What the print preview shows of the rows that Print or View Previous left in the session.</summary>
+        Public Function Preview() As String
+            Return Send("/LabResult/ResultPrintPreview.aspx").Content.ReadAsStringAsync().Result
+        End Function
+
         Public Function Send(path As String, Optional form As Dictionary(Of String, String) = Nothing) As HttpResponseMessage
             Return If(form Is Nothing, Client.GetAsync(path), Client.PostAsync(path, New FormUrlEncodedContent(form))).Result
         End Function
@@ -65,6 +70,11 @@ Public Class ResultEntryDCTests
 
     Private Shared Function Text(html As String, id As String) As String
         Return Regex.Match(html, "id=""" & id & """[^>]*>([^<]*)<").Groups(1).Value
+    End Function
+
+    ''' <summary>The bill lines of the bill's rows in the print preview.</summary>
+    Private Shared Function PreviewedLines(browser As Browser, bill As String) As IEnumerable(Of String)
+        Return Regex.Matches(browser.Preview(), "<td>" & bill & "</td><td>(\d)</td>").Select(Function(m) m.Groups(1).Value)
     End Function
 
     <Fact>
@@ -144,7 +154,7 @@ Public Class ResultEntryDCTests
         Dim browser As New Browser("U1")
         browser.Open("T2")
         Assert.Contains("PrintPreview('ResultPrintPreview.aspx?Page=ResultPrint');", browser.PostBack("btnPrint"))
-        Assert.Contains("<td>T2</td><td>1</td><td>BN2</td><td>CBC</td><td>DC</td><td>D</td><td>HAEM</td><td>S2</td>", browser.Send("/LabResult/ResultPrintPreview.aspx").Content.ReadAsStringAsync().Result)
+        Assert.Contains("<td>T2</td><td>1</td><td>BN2</td><td>CBC</td><td>DC</td><td>D</td><td>HAEM</td><td>S2</td>", browser.Preview())
     End Sub
 
     <Fact>
@@ -164,13 +174,11 @@ Public Class ResultEntryDCTests
         Dim browser As New Browser("U3")
         browser.Open("T4")
         Assert.Contains("PrintPreview('ResultPrintPreview.aspx?Page=ResultPreview&PrintStat=N&Mode=P');", browser.PostBack("btnViewpreResult"))
-        Dim preview As String = browser.Send("/LabResult/ResultPrintPreview.aspx").Content.ReadAsStringAsync().Result
-        Assert.Equal({"1"}, Regex.Matches(preview, "<td>T4</td><td>(\d)</td>").Select(Function(m) m.Groups(1).Value))
+        Assert.Equal({"1"}, PreviewedLines(browser, "T4"))
         browser = New Browser("U1")
         browser.Open("T4")
         browser.PostBack("btnViewpreResult")
-        preview = browser.Send("/LabResult/ResultPrintPreview.aspx").Content.ReadAsStringAsync().Result
-        Assert.Equal({"1", "2"}, Regex.Matches(preview, "<td>T4</td><td>(\d)</td>").Select(Function(m) m.Groups(1).Value))
+        Assert.Equal({"1", "2"}, PreviewedLines(browser, "T4"))
         browser.Open("T5")
         Assert.Contains("ShowError('Error','No result found ');", browser.PostBack("btnViewpreResult"))
     End Sub
