@@ -93,6 +93,7 @@ Public Class ResultEntryDCTests
         Assert.Equal("LT1", Value(html, "hidlabtechcode"))
         Assert.Equal("Tech One", Value(html, "txtlabtech"))
         Assert.Equal("", Value(html, "hdnMode"))
+        Assert.Equal("", Text(New Browser("U1").Open("T3"), "DivpatType").Trim)
     End Sub
 
     <Fact>

@@ -1,10 +1,10 @@
 -- The tests' data. Users: U1 every right and technician LT1; U2 only the provisional mark and LT2; U3 no right, none.
 INSERT INTO PATIENT VALUES ('P1', 'Mr', 'Test One', 'M', 45, 2, 10), ('P2', 'Ms', 'Test Two', 'F', 0, 0, 3);
-INSERT INTO BILL VALUES ('T1', 'BN1', 'P1', 'Dr. Doc', 'I', 'H1'), ('T2', 'BN2', 'P2', 'Dr. Doc', 'O', 'H1'), ('T3', 'BN3', 'P1', 'Dr. Doc', 'O', 'H1'),
+INSERT INTO BILL VALUES ('T1', 'BN1', 'P1', 'Dr. Doc', 'I', 'H1'), ('T2', 'BN2', 'P2', 'Dr. Doc', 'O', 'H1'), ('T3', 'BN3', 'P1', 'Dr. Doc', NULL, 'H1'),
     ('T4', 'BN4', 'P1', 'Dr. Doc', 'O', 'H1'), ('T5', 'BN5', 'P2', 'Dr. Doc', 'O', 'H1'), ('T6', 'BN6', 'P2', 'Dr. Doc', 'O', 'H1'),
     ('T7', 'BN7', 'P2', 'Dr. Doc', 'O', 'H1');
 INSERT INTO TEST VALUES ('DC', 'Differential Count', 120, 'HAEM'), ('HB', 'Haemoglobin', 60, 'HAEM');
--- T1 new; T2 entered, hidden and provisional; T3 entered and blocked; T4 entered lines: 1 plain, 2 hidden, 3 blocked, 4 not entered;
+-- T1 new; T2 entered, hidden and provisional; T3 entered and blocked, with no in/out-patient mark; T4 entered lines: 1 plain, 2 hidden, 3 blocked, 4 not entered;
 -- T5 new, half its turnaround time past; T6 verified, past its turnaround time; T7 new, for the save.
 INSERT INTO TESTRESULT (BMC_SLNO, BMC_CNT, PD_CODE, TSC_PDCODESUB, PDC_TESTREPTYPE, LB_CODE, SMC_SLNO, SMC_COLLECTEDON, TSC_WORKLISTNO,
         TSC_RESULTHIDE, TSC_CHECKED, TSC_PRINTED, TSC_ENTRYDONE) VALUES

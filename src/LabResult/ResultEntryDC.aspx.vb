@@ -81,7 +81,7 @@ Partial Class LabResult_ResultEntryDC
             DivBillNo.InnerText = IIf(Not IsDBNull(dt.Rows(0)("BM_NO")), dt.Rows(0)("BM_NO").ToString.Trim, "")
             DivPatNo.InnerText = IIf(Not IsDBNull(dt.Rows(0)("PT_NO")), dt.Rows(0)("PT_NO").ToString.Trim, "")
             ptname = IIf(Not IsDBNull(dt.Rows(0)("SAC_ALIAS")), dt.Rows(0)("SAC_ALIAS").ToString.Trim + ".", "") & " " & IIf(Not IsDBNull(dt.Rows(0)("PTC_NAME")), dt.Rows(0)("PTC_NAME").ToString.Trim, "")
-            If Not IsNothing(dt.Rows(0)("BMC_IPOP")) AndAlso dt.Rows(0)("BMC_IPOP").Trim.Length > 0 Then
+            If Not IsDBNull(dt.Rows(0)("BMC_IPOP")) AndAlso dt.Rows(0)("BMC_IPOP").Trim.Length > 0 Then
                 Select Case dt.Rows(0)("BMC_IPOP").Trim
                     Case "I"
                         DivpatType.Attributes.Add("class", "IP Legend")
