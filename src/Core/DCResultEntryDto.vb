@@ -7,9 +7,9 @@ Namespace Cylaza.Mediware.CAS.Core
         Public Property Mono As String
         Public Property Baso As String
         Public Property Blast As String
-        Public Property PMeylo As String
-        Public Property Meylo As String
-        Public Property MMeylo As String
+        Public Property PMyelo As String
+        Public Property Myelo As String
+        Public Property MMyelo As String
         Public Property Stab As String
         Public Property Others As String
         Public Property EntryDone As String

@@ -66,17 +66,17 @@ Namespace Cylaza.Mediware.CAS.Domain
                         End If
                     End Using
                     Dim counts() As Object = {"@Neutro", dto.Neutro, "@Lymph", dto.Lymph, "@Eosin", dto.Eosin, "@Mono", dto.Mono, "@Baso", dto.Baso,
-                        "@Blast", dto.Blast, "@PMeylo", dto.PMeylo, "@Meylo", dto.Meylo, "@MMeylo", dto.MMeylo, "@Stab", dto.Stab, "@Others", dto.Others,
+                        "@Blast", dto.Blast, "@PMyelo", dto.PMyelo, "@Myelo", dto.Myelo, "@MMyelo", dto.MMyelo, "@Stab", dto.Stab, "@Others", dto.Others,
                         "@EntryDone", dto.EntryDone, "@UserCode", dto.UserCode, "@HoCode", dto.MultiHospitalCode, "@OuCode", dto.OuCode}
                     Dim saved As Integer
                     If dto.Mode = "Save" Then
                         saved = Command(con, "INSERT INTO DCRESULT (BMC_SLNO, BMC_CNT, PD_CODE, DCC_NEUTRO, DCC_LYMPH, DCC_EOSIN, DCC_MONO, DCC_BASO, DCC_BLAST," &
                             " DCC_PMYELO, DCC_MYELO, DCC_MMYELO, DCC_STAB, DCC_OTHERS, RPC_DONE, USER_CODE, HO_CODE, OU_CODE) VALUES (@BillNo, @BmcCnt, @PdCode," &
-                            " @Neutro, @Lymph, @Eosin, @Mono, @Baso, @Blast, @PMeylo, @Meylo, @MMeylo, @Stab, @Others, @EntryDone, @UserCode, @HoCode, @OuCode)",
+                            " @Neutro, @Lymph, @Eosin, @Mono, @Baso, @Blast, @PMyelo, @Myelo, @MMyelo, @Stab, @Others, @EntryDone, @UserCode, @HoCode, @OuCode)",
                             counts.Concat(testKey).ToArray()).ExecuteNonQuery()
                     Else
                         saved = Command(con, "UPDATE DCRESULT SET DCC_NEUTRO = @Neutro, DCC_LYMPH = @Lymph, DCC_EOSIN = @Eosin, DCC_MONO = @Mono, DCC_BASO = @Baso," &
-                            " DCC_BLAST = @Blast, DCC_PMYELO = @PMeylo, DCC_MYELO = @Meylo, DCC_MMYELO = @MMeylo, DCC_STAB = @Stab, DCC_OTHERS = @Others," &
+                            " DCC_BLAST = @Blast, DCC_PMYELO = @PMyelo, DCC_MYELO = @Myelo, DCC_MMYELO = @MMyelo, DCC_STAB = @Stab, DCC_OTHERS = @Others," &
                             " RPC_DONE = @EntryDone, USER_CODE = @UserCode, HO_CODE = @HoCode, OU_CODE = @OuCode WHERE DCC_SLNO = @Slno",
                             counts.Concat({"@Slno", dto.Slno}).ToArray()).ExecuteNonQuery()
                     End If

@@ -307,11 +307,11 @@ Partial Class LabResult_ResultEntryDC
                 .Eosin = txteosin.Value
                 .BillNo = hidbmcslno.Value
                 .Lymph = txtlymph.Value
-                .Meylo = txtmyelo.Value
-                .MMeylo = txtmmyelo.Value
+                .Myelo = txtmyelo.Value
+                .MMyelo = txtmmyelo.Value
                 .Mono = txtmono.Value
                 .Stab = txtstab.Value
-                .PMeylo = txtpmyelo.Value
+                .PMyelo = txtpmyelo.Value
 
                 .Others = txtremarks.Value
                 .PdCode = hidpdcode.Value
