@@ -294,9 +294,9 @@ Partial Class LabResult_ResultEntryDC
     End Sub
 
     Private Sub SaveDCResultEntry()
-        Dim objIndentDto As New Cylaza.Mediware.CAS.Core.DCResultEntryDto
+        Dim objDCResultDto As New Cylaza.Mediware.CAS.Core.DCResultEntryDto
         If ValidatePage() Then
-            With objIndentDto
+            With objDCResultDto
 
 
                 .Neutro = txtNeutro.Value
@@ -338,7 +338,7 @@ Partial Class LabResult_ResultEntryDC
             End With
 
             Dim returnDto As New Cylaza.Mediware.CAS.Core.DCResultEntryDto
-            returnDto = New Cylaza.Mediware.CAS.Domain.LabResultBLL().SaveDcResultEntry(objIndentDto)
+            returnDto = New Cylaza.Mediware.CAS.Domain.LabResultBLL().SaveDcResultEntry(objDCResultDto)
             If returnDto.ReturnStatus = "T" Then
                 _genFun.RunScript(Me, "ShowError('Info','Data saved successfully')", False)
                 LoadResult()
@@ -445,20 +445,20 @@ Partial Class LabResult_ResultEntryDC
 
             Cnt = 0
             Cnt = (dtr.Select("CMENU_UNIQUEID='ALLOW_TO_VIEW_HIDDEN_RESU'").Count)
-            Dim dtRrintResult As New DataTable
-            dtRrintResult.Columns.Add("BmcSlno")
-            dtRrintResult.Columns.Add("BmcCnt")
-            dtRrintResult.Columns.Add("BmNo")
-            dtRrintResult.Columns.Add("PdCode")
-            dtRrintResult.Columns.Add("PdSubCode")
-            dtRrintResult.Columns.Add("REPTYPE")
-            dtRrintResult.Columns.Add("PGCODE")
-            dtRrintResult.Columns.Add("SMC_SLNO")
+            Dim dtPrintResult As New DataTable
+            dtPrintResult.Columns.Add("BmcSlno")
+            dtPrintResult.Columns.Add("BmcCnt")
+            dtPrintResult.Columns.Add("BmNo")
+            dtPrintResult.Columns.Add("PdCode")
+            dtPrintResult.Columns.Add("PdSubCode")
+            dtPrintResult.Columns.Add("REPTYPE")
+            dtPrintResult.Columns.Add("PGCODE")
+            dtPrintResult.Columns.Add("SMC_SLNO")
 
             Dim dtr1 As New DataTable
             dtr1 = (New Cylaza.Mediware.CAS.Domain.LabResultBLL()).GetSelectedResultForTempPrint(bmcslno)
             For Each row As Object In dtr1.Rows
-                Dim dr As DataRow = dtRrintResult.NewRow()
+                Dim dr As DataRow = dtPrintResult.NewRow()
                 If Not row("tsc_printed") = "B" Then
                     If row("tsc_resulthideParam") = "Y" Then
                         If Cnt > 0 Then
@@ -470,7 +470,7 @@ Partial Class LabResult_ResultEntryDC
                             dr("REPTYPE") = row("PDC_TESTREPTYPE")
                             dr("PGCODE") = row("PG_CODE")
                             dr("SMC_SLNO") = row("SMC_SLNO")
-                            dtRrintResult.Rows.Add(dr)
+                            dtPrintResult.Rows.Add(dr)
                         End If
                     Else
                         dr("BmcSlno") = row("BMC_SLNO")
@@ -481,18 +481,18 @@ Partial Class LabResult_ResultEntryDC
                         dr("REPTYPE") = row("PDC_TESTREPTYPE")
                         dr("PGCODE") = row("PG_CODE")
                         dr("SMC_SLNO") = row("SMC_SLNO")
-                        dtRrintResult.Rows.Add(dr)
+                        dtPrintResult.Rows.Add(dr)
                     End If
                 End If
             Next
-            If dtRrintResult.Rows.Count > 0 Then
+            If dtPrintResult.Rows.Count > 0 Then
                 Dim PrintPrmValues As String = ""
                 Dim PrintMode As String = ""
                 PrintMode = "P"
                 Dim UrlPage As String
                 UrlPage = "ResultPrintPreview.aspx?Page=ResultPreview"
                 UrlPage = UrlPage + "&PrintStat=N" + "&Mode=" + PrintMode
-                Session("PrintData") = dtRrintResult
+                Session("PrintData") = dtPrintResult
 
                 gt.RunScript(Me, "PrintPreview('" + UrlPage + "');", False)
             Else
