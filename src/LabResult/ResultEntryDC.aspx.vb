@@ -11,16 +11,16 @@ Partial Class LabResult_ResultEntryDC
         If Not IsPostBack Then
             _genFun.CheckSession()
             If Not IsNothing(Request("PdCode")) AndAlso Request("PdCode").Trim.Length > 0 Then
-                hidpdcode.Value = Request("PdCode").ToString.Trim
+                hidpdcode.Value = Request("PdCode").Trim
             End If
             If Not IsNothing(Request("BmcSlno")) Then
-                hidbmcslno.Value = Request("BmcSlno").ToString.Trim
+                hidbmcslno.Value = Request("BmcSlno").Trim
             End If
             If Not IsNothing(Request("bmcCnt")) AndAlso Request("bmcCnt").Trim.Length > 0 Then
-                hidbmccnt.Value = Request("bmcCnt").ToString.Trim
+                hidbmccnt.Value = Request("bmcCnt").Trim
             End If
             If Not IsNothing(Request("Pdsubcode")) AndAlso Request("Pdsubcode").Trim.Length > 0 Then
-                hidpdsubcode.Value = Request("Pdsubcode").ToString.Trim
+                hidpdsubcode.Value = Request("Pdsubcode").Trim
             End If
             If Not IsNothing(Request("Ptype")) AndAlso Request("Ptype").Trim.Length > 0 Then
                 If Request("Ptype") = "VIP" Or Request("Ptype") = "VVIP" Then
@@ -259,17 +259,13 @@ Partial Class LabResult_ResultEntryDC
     Private Sub LoadRights()
         Dim objMenu As New Cylaza.Mediware.CAS.Domain.MenuBLL
         Dim dtMenu As DataTable
-        dtMenu = New DataTable
-        Dim sbr1 As New Text.StringBuilder
-        Dim Allow_Resend_Values As String = ""
         dtMenu = objMenu.GetUserMenuData(Session("HoCode"), Session("UserCode"), Session("UserName"), "LR", "S", "")
         Me.ViewState("Rights") = dtMenu
 
 
-        Dim labsettings As New Cylaza.Mediware.CAS.Core.LABParameterSettingDTO
+        Dim labsettings As Cylaza.Mediware.CAS.Core.LABParameterSettingDTO
         Dim labbll As New Cylaza.Mediware.CAS.Domain.LabResultBLL
-        Dim gt As New GenFunction
-        gt.CheckSession()
+        _genFun.CheckSession()
         labsettings = labbll.GetLabParameter(Session("HoCode"), Session("LbCode"))
         '----------------------WorkList Required-----------------------
         Dim LR_WORKLISTREQ As Char = labsettings.WorkListRequired
@@ -337,7 +333,7 @@ Partial Class LabResult_ResultEntryDC
                 .OuCode = Session("OutletCode").ToString
             End With
 
-            Dim returnDto As New Cylaza.Mediware.CAS.Core.DCResultEntryDto
+            Dim returnDto As Cylaza.Mediware.CAS.Core.DCResultEntryDto
             returnDto = New Cylaza.Mediware.CAS.Domain.LabResultBLL().SaveDcResultEntry(objDCResultDto)
             If returnDto.ReturnStatus = "T" Then
                 _genFun.RunScript(Me, "ShowError('Info','Data saved successfully')", False)
@@ -364,13 +360,12 @@ Partial Class LabResult_ResultEntryDC
         Try
             Dim printTable As New DataTable
             Dim ResultFunct As New Cylaza.Mediware.CAS.Domain.LabResultBLL
-            Dim ResTable As New DataTable
+            Dim ResTable As DataTable
             ResTable = ResultFunct.GetResultVerification("", System.Web.HttpContext.Current.Session("lbCode"), " and TESTRESULT.PDC_TESTREPTYPE in ('D') and testresult.TSC_PDCODESUB='" & hidpdsubcode.Value.Trim.Replace("'", "''") & "'  and testresult.BMC_CNT='" & Replace(Request("bmcCnt"), "'", "''") & "'", System.Web.HttpContext.Current.Session("HoCode"), Request("BmcSlno"), "", False, False, False, "")
             If ResTable.Rows.Count > 0 Then
-                Dim Cnt As Integer = 0
+                Dim Cnt As Integer
 
 
-                Cnt = 0
                 Cnt = (DirectCast(Me.ViewState("Rights"), DataTable).Select("CMENU_UNIQUEID='ALLOW_TO_VIEW_HIDDEN_RESU'").Count)
 
                 printTable.Columns.Add("BmcSlno")
@@ -437,13 +432,11 @@ Partial Class LabResult_ResultEntryDC
         Try
 
             Dim bmcslno As String = Request("BmcSlno")
-            Dim Resultprint As New System.Web.UI.WebControls.Table
 
             Dim dtr As DataTable
             dtr = New Cylaza.Mediware.CAS.Domain.MenuBLL().GetUserMenuData(System.Web.HttpContext.Current.Session("HoCode"), System.Web.HttpContext.Current.Session("UserCode"), System.Web.HttpContext.Current.Session("UserName"), "LR", "S", "")
             Dim Cnt As Integer
 
-            Cnt = 0
             Cnt = (dtr.Select("CMENU_UNIQUEID='ALLOW_TO_VIEW_HIDDEN_RESU'").Count)
             Dim dtPrintResult As New DataTable
             dtPrintResult.Columns.Add("BmcSlno")
@@ -455,7 +448,7 @@ Partial Class LabResult_ResultEntryDC
             dtPrintResult.Columns.Add("PGCODE")
             dtPrintResult.Columns.Add("SMC_SLNO")
 
-            Dim dtr1 As New DataTable
+            Dim dtr1 As DataTable
             dtr1 = (New Cylaza.Mediware.CAS.Domain.LabResultBLL()).GetSelectedResultForTempPrint(bmcslno)
             For Each row As Object In dtr1.Rows
                 Dim dr As DataRow = dtPrintResult.NewRow()
@@ -486,7 +479,6 @@ Partial Class LabResult_ResultEntryDC
                 End If
             Next
             If dtPrintResult.Rows.Count > 0 Then
-                Dim PrintPrmValues As String = ""
                 Dim PrintMode As String = ""
                 PrintMode = "P"
                 Dim UrlPage As String
